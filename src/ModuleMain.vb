@@ -1,0 +1,8 @@
+Module ModuleMain
+
+    <STAThread()>
+    Sub Main()
+        Application.Run(New FormMain)
+    End Sub
+
+End Module
