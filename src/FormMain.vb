@@ -52,8 +52,8 @@ Public Class FormMain
     Private Sub InitializeGrades()
         Grades = New DataTable
         Grades.Columns.Add("ID")
-        Grades.Columns.Add("Grade")
-        Grades.Columns.Add("Remark")
+        Grades.Columns.Add("Grade").DefaultValue = ""
+        Grades.Columns.Add("Remark").DefaultValue = ""
     End Sub
 
     Private Sub InitComboBoxesCourseType()
