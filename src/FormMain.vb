@@ -31,7 +31,8 @@ Public Class FormMain
 
     Private Sub TextFile_DragEnter(sender As System.Object, e As System.Windows.Forms.DragEventArgs) Handles TextFile.DragEnter
 
-        ' Accepts any dragged data. A drop that carries no file list gives no array here.
+        ' Accepts any dragged data. A drop that carries no file list gives no array, and the drop
+        ' handlers then ignore it.
         e.Effect = DragDropEffects.All
 
     End Sub
@@ -41,7 +42,7 @@ Public Class FormMain
         Dim files() As String
         files = e.Data.GetData(System.Windows.Forms.DataFormats.FileDrop)
 
-        If (files.Length <> 0) Then
+        If (files IsNot Nothing AndAlso files.Length <> 0) Then
             TextFile.Text = files(0)
             ConvertFile(files(0))
             GridMain.SelectionMode = DataGridViewSelectionMode.FullRowSelect
@@ -117,7 +118,8 @@ Public Class FormMain
             End If
 
             ' Header values come from fixed (row, column) cells. If there is no initial input
-            ' sheet, the next line throws and the catch below leaves the grid as it was.
+            ' sheet, the next line throws and the catch below shows the error and leaves the grid as
+            ' it was.
             SheetInput = GetInitialInputSheet(Book)
             MyRange = SheetInput.Cells.Item(12, 10) 'Subject
             Subject = MyRange.Value()
@@ -237,8 +239,7 @@ Public Class FormMain
             Next
 
 
-            ' Second student block on the same sheet, read with the same rules except the ones
-            ' noted below.
+            ' Second student block on the same sheet, read with the same rules.
             RowStart = 76
             RowCount = GetNumberOfRows(Sheet, RowStart, ColumnID)
 
@@ -303,8 +304,6 @@ Public Class FormMain
                         Else
                             Remark = "Passed"
                         End If
-                    Else
-                        Grade = ""
                     End If
 
 
@@ -319,8 +318,6 @@ Public Class FormMain
                         Else
                             Remark = "Passed"
                         End If
-                    Else
-                        Grade = ""
                     End If
 
                 End If
@@ -342,7 +339,7 @@ Public Class FormMain
 
 
         Catch ex As Exception
-            ' do nothing
+            MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' Stops Excel from prompting about the open workbook, which is never saved.
@@ -515,7 +512,7 @@ Public Class FormMain
         ' The log name is built from the source path with "\", ":" and "." changed to "-", plus
         ' the current time with "/" and ":" changed to "-". File.Copy throws if this folder is
         ' missing or the name already exists.
-        Dim toDir As String = "C:\ExcelLogs\" & TextFile.Text.Replace("\", "-").Replace(":", "-").Replace(".", "-") & DateTime.Now.ToString.Replace("/", "-").Replace(":", "-") & ".xlxs"
+        Dim toDir As String = "C:\ExcelLogs\" & TextFile.Text.Replace("\", "-").Replace(":", "-").Replace(".", "-") & DateTime.Now.ToString.Replace("/", "-").Replace(":", "-") & Path.GetExtension(filename)
 
         If File.Exists(filename) Then
             File.Copy(filename, toDir)
@@ -531,7 +528,7 @@ Public Class FormMain
         Dim files() As String
         files = e.Data.GetData(System.Windows.Forms.DataFormats.FileDrop)
 
-        If (files.Length <> 0) Then
+        If (files IsNot Nothing AndAlso files.Length <> 0) Then
             TextFile.Text = files(0)
             ConvertFile(files(0))
             GridMain.SelectionMode = DataGridViewSelectionMode.FullRowSelect
@@ -547,7 +544,7 @@ Public Class FormMain
         Dim files() As String
         files = e.Data.GetData(System.Windows.Forms.DataFormats.FileDrop)
 
-        If (files.Length <> 0) Then
+        If (files IsNot Nothing AndAlso files.Length <> 0) Then
             TextFile.Text = files(0)
             ConvertFile(files(0))
             GridMain.SelectionMode = DataGridViewSelectionMode.FullRowSelect

@@ -1,15 +1,16 @@
 ''' <summary>
 ''' Drives FormMain through its own controls and handlers on ClassRecord.xlsx: an "Initial Input" sheet and a
 ''' "Grading Sheet" whose first block (rows 15 to 18) holds a blank Prelims grade and an INC, and whose second
-''' block (rows 76 and 77) holds a blank remark cell.
+''' block (rows 76 to 78) holds blank remark cells, an INC and a decimal grade.
 ''' </summary>
 Public Class FormMainTests
+    Implements IDisposable
 
     Private ReadOnly Book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ClassRecord.xlsx")
 
     ' Undergraduate Prelims: 2021-0003 has no Prelims grade and is left out.
     Private Const Prelims As String = "2021-0001,90,Passed," & vbCrLf & "2021-0002,70,Failed," & vbCrLf &
-        "2021-0004,,NFE," & vbCrLf & "2021-0101,80,Passed," & vbCrLf & "2021-0102,88,Passed"
+        "2021-0004,,NFE," & vbCrLf & "2021-0101,80,Passed," & vbCrLf & "2021-0102,88,Passed," & vbCrLf & "2021-0103,,NFE"
 
     Private Shared Function ShowForm() As FormMain
         Dim Form As New FormMain
@@ -24,9 +25,30 @@ Public Class FormMainTests
         GetType(Control).GetMethod(OnEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
     End Sub
 
-    Private Sub Drop(ByVal Target As Control)
-        Dim Data As New DataObject(DataFormats.FileDrop, New String() {Book})
+    Private Sub Drop(ByVal Target As Control, Optional ByVal Data As DataObject = Nothing)
+        If Data Is Nothing Then Data = New DataObject(DataFormats.FileDrop, New String() {Book})
         Raise(Target, "OnDragDrop", New DragEventArgs(Data, 0, 0, 0, DragDropEffects.All, DragDropEffects.All))
+    End Sub
+
+    ''' <summary>
+    ''' Captions of the message boxes shown so far. Each box is closed as the user's OK does: a log copy of the
+    ''' same workbook within the same second, or with no log folder, shows one.
+    ''' </summary>
+    Private ReadOnly Captions As New List(Of String)
+    Private ReadOnly Closer As New System.Windows.Forms.Timer With {.Interval = 100}
+
+    Public Sub New()
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(Open) Open.Modal).ToList()
+                                        Captions.Add(Box.Text)
+                                        Box.Close()
+                                    Next
+                                End Sub
+        Closer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Closer.Dispose()
     End Sub
 
     <Fact>
@@ -53,13 +75,16 @@ Public Class FormMainTests
                 Form.btnResetValues.PerformClick()
                 Drop(Target)
                 Assert.Equal(Prelims, Form.TextCSV.Text)
+                ' Dropped text carries no file list and is ignored.
+                Drop(Target, New DataObject(DataFormats.Text, "2021-0001,90,Passed"))
+                Assert.Equal(Prelims, Form.TextCSV.Text)
             Next
 
             Assert.Equal(Book, Form.TextFile.Text)
             Assert.Equal(Prelims, Clipboard.GetText())
             Assert.Equal({"CS 201", "Data Structures", "Juan Dela Cruz", "BSCS-2A", "MWF 8:00-9:00", "TTh 1:00-3:00"},
                          {Form.lblCourse.Text, Form.lblSubject.Text, Form.lblInstructor.Text, Form.lblSection.Text, Form.lblSched.Text, Form.lblSchedLab.Text})
-            Assert.Equal(6, Form.GridMain.Rows.Count)
+            Assert.Equal(7, Form.GridMain.Rows.Count)
             Assert.Equal("2021-0003", CStr(Form.GridMain.Rows(2).Cells(0).Value))
             Assert.Equal(File.ReadAllBytes(Book), File.ReadAllBytes(Directory.GetFiles(LogDir)(0)))
         End Using
@@ -71,7 +96,14 @@ Public Class FormMainTests
             Form.TextFile.Text = Book
             Form.cmbGradingPeriod.SelectedItem = "Midterms"
             Assert.Equal("2021-0001,80,Passed," & vbCrLf & "2021-0002,86,Passed," & vbCrLf & "2021-0003,82,Passed," & vbCrLf &
-                         "2021-0004,77,Passed," & vbCrLf & "2021-0101,95,Passed," & vbCrLf & "2021-0102,84,Passed", Form.TextCSV.Text)
+                         "2021-0004,77,Passed," & vbCrLf & "2021-0101,95,Passed," & vbCrLf & "2021-0102,84,Passed," & vbCrLf &
+                         "2021-0103,84.5,", Form.TextCSV.Text)
+
+            ' A path that names no workbook ends in an error message, not in silence.
+            Form.TextFile.Text = Path.Combine(Path.GetDirectoryName(Book), "Missing.xlsx")
+            Captions.Clear()
+            Form.cmbGradingPeriod.SelectedItem = "Finals"
+            Assert.Equal({"Error"}, Captions)
         End Using
     End Sub
 
