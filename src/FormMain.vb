@@ -83,12 +83,10 @@ Public Class FormMain
         Dim Sheet As Excel.Worksheet = Nothing
         Dim SheetInput As Excel.Worksheet = Nothing
         Dim Instructor As String = ""
-        Dim Lec As Integer = 0
         Dim Schedule As String = ""
         Dim ScheduleLab As String = ""
         Dim Section As String = ""
         Dim MyRange As Excel.Range
-        Dim StartRow As Integer = 15
         Dim RowStart As Integer = 15
         Dim ColumnID As Integer = 1
         Dim ColumnGrade As Integer = 0
