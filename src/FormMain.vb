@@ -510,10 +510,10 @@ Public Class FormMain
         ' The log name is built from the source path with "\", ":" and "." changed to "-", plus
         ' the current time with "/" and ":" changed to "-". File.Copy throws if this folder is
         ' missing or the name already exists.
-        Dim toDir As String = "C:\ExcelLogs\" & TextFile.Text.Replace("\", "-").Replace(":", "-").Replace(".", "-") & DateTime.Now.ToString.Replace("/", "-").Replace(":", "-") & Path.GetExtension(filename)
+        Dim toFile As String = "C:\ExcelLogs\" & TextFile.Text.Replace("\", "-").Replace(":", "-").Replace(".", "-") & DateTime.Now.ToString.Replace("/", "-").Replace(":", "-") & Path.GetExtension(filename)
 
         If File.Exists(filename) Then
-            File.Copy(filename, toDir)
+            File.Copy(filename, toFile)
         End If
 
     End Sub
